@@ -1,5 +1,7 @@
 Public Class FakeDesktopTests
 
+    Private Shared closer As Timer
+
     ' Runs a test on a thread of its own: My.Forms gives each thread new default forms.
     Private Shared Sub OnNewThread(ByVal test As Action(Of Global.FakeDesktop.My.MyProject.MyForms))
         Dim failure As Exception = Nothing
@@ -9,6 +11,7 @@ Public Class FakeDesktopTests
                                            Catch ex As Exception
                                                failure = ex
                                            Finally
+                                               If closer IsNot Nothing Then closer.Dispose()
                                                For Each shown As Form In Application.OpenForms.Cast(Of Form).ToList()
                                                    shown.Dispose()
                                                Next
@@ -36,7 +39,8 @@ Public Class FakeDesktopTests
     ' Closes each message box as it opens, and keeps its caption.
     Private Shared Function ClosingBoxes() As List(Of String)
         Dim captions As New List(Of String)
-        Dim closer As New Timer With {.Interval = 100}
+        ' Mono fires a timer on whichever thread pumps, so OnNewThread stops it when the test ends.
+        closer = New Timer With {.Interval = 100}
         AddHandler closer.Tick, Sub()
                                     For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList()
                                         captions.Add(box.Text)
